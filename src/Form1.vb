@@ -113,7 +113,7 @@ Public Class Form1
     ''' Variable contenant le chemin d'accès de la corbeille de Photo View
     ''' </summary>
     ''' <remarks>Variable utilisée lors du deplacement des images vers la corbeille de Photo View</remarks>
-    Dim Corbeille As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\Corbeille Photo View"
+    Dim Corbeille As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & IO.Path.DirectorySeparatorChar & "Corbeille Photo View"
 
     ''' <summary>
     ''' Procedure qui lance l'API de Windows pour changer le fond d'écran
@@ -351,7 +351,7 @@ Public Class Form1
         Calcul_CenterScreen()
 
         ' L'étiquette sous le menu affiche les informations nécéssaires sur l'image
-        L_NomImage.Text = "Image " & (IndexCourant + 1) & " sur " & AlbumPhoto.Count & "  -  Format: " & Path.Remove(0, Path.Length - 4).Replace(".", "").ToUpper & "  -  Nom: " & Path.Remove(0, Path.LastIndexOf("\") + 1)
+        L_NomImage.Text = "Image " & (IndexCourant + 1) & " sur " & AlbumPhoto.Count & "  -  Format: " & Path.Remove(0, Path.Length - 4).Replace(".", "").ToUpper & "  -  Nom: " & Path.Remove(0, Path.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
         ' This cuts from the last dot in the whole label to its end, which removes the extension
         ' from the name. "my.photo.jpg" is shown as "my.photo".
         L_NomImage.Text = L_NomImage.Text.Remove(L_NomImage.Text.LastIndexOf("."), L_NomImage.Text.Length - L_NomImage.Text.LastIndexOf("."))
@@ -380,7 +380,7 @@ Public Class Form1
         ' was opened with Photo View.
         If Arguments.Count > 1 Then
             ' Le chemin d'accès est réccupéré et séparé du nom de fichier
-            PathDossier = Arguments(1).Remove((Arguments(1).LastIndexOf("\")), Arguments(1).Length - Arguments(1).LastIndexOf("\")) & "\"
+            PathDossier = Arguments(1).Remove((Arguments(1).LastIndexOf(IO.Path.DirectorySeparatorChar)), Arguments(1).Length - Arguments(1).LastIndexOf(IO.Path.DirectorySeparatorChar)) & IO.Path.DirectorySeparatorChar
             ' The album is emptied so it lists only files from this folder.
             AlbumPhoto.Clear()
 
@@ -633,18 +633,18 @@ Public Class Form1
                     ' The trash folder on the desktop is created on first use.
                     If Not Directory.Exists(Corbeille) Then Directory.CreateDirectory(Corbeille)
                     ' Test si le nom du fichier existe déja dans la corbeille
-                    If File.Exists(Corbeille & "\" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1)) Then
+                    If File.Exists(Corbeille & IO.Path.DirectorySeparatorChar & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)) Then
                         ' When "image.png" already exists in the trash folder, the first free name
                         ' among "0_image.png", "1_image.png", and so on is used.
                         Dim Compteur As Int64 = 0
                         ' Teste si le nom du fichier existe déja dans la corbeille, et rajoute un compteur avant le nom du fichier (ex: (0_image.png, 1_image.png, sans boucle de correction)
-                        Do Until File.Exists(Corbeille & "\" & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1)) = False
+                        Do Until File.Exists(Corbeille & IO.Path.DirectorySeparatorChar & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)) = False
                             Compteur += 1
                         Loop
-                        File.Move(AlbumPhoto.Item(Index), Corbeille & "\" & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1))
+                        File.Move(AlbumPhoto.Item(Index), Corbeille & IO.Path.DirectorySeparatorChar & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
                     Else
                         ' Si le nom n'existe pas, alors on déplace l'image et on garde son nom
-                        File.Move(AlbumPhoto.Item(Index), Corbeille & "\" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1))
+                        File.Move(AlbumPhoto.Item(Index), Corbeille & IO.Path.DirectorySeparatorChar & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
                     End If
                     If AlbumPhoto.Count > 1 Then
                         ' Supprime l'image de la collection AlbumPhoto, aisni que tout espace vide dans la memoire du programme
@@ -1114,18 +1114,18 @@ Public Class Form1
                     Me.BackgroundImage.Dispose()
                     If Not Directory.Exists(Corbeille) Then Directory.CreateDirectory(Corbeille)
                     ' Test si le nom du fichier existe déja dans la corbeille
-                    If File.Exists(Corbeille & "\" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1)) Then
+                    If File.Exists(Corbeille & IO.Path.DirectorySeparatorChar & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)) Then
                         ' The same numbering as for the Delete key: the first free "N_name" in the
                         ' trash folder.
                         Dim Compteur As Int64 = 0
                         ' Teste si le nom du fichier existe déja dans la corbeille, et rajoute un compteur avant le nom du fichier (ex: (0_image.png, 1_image.png, sans boucle de correction)
-                        Do Until File.Exists(Corbeille & "\" & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1)) = False
+                        Do Until File.Exists(Corbeille & IO.Path.DirectorySeparatorChar & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)) = False
                             Compteur += 1
                         Loop
-                        File.Move(AlbumPhoto.Item(Index), Corbeille & "\" & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1))
+                        File.Move(AlbumPhoto.Item(Index), Corbeille & IO.Path.DirectorySeparatorChar & Compteur & "_" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
                     Else
                         ' Si le nom n'existe pas, alors on déplace l'image et on garde son nom
-                        File.Move(AlbumPhoto.Item(Index), Corbeille & "\" & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf("\") + 1))
+                        File.Move(AlbumPhoto.Item(Index), Corbeille & IO.Path.DirectorySeparatorChar & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
                     End If
                     If AlbumPhoto.Count > 1 Then
                         ' Supprime l'image de la collection AlbumPhoto, aisni que tout espace vide dans la memoire du programme
