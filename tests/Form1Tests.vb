@@ -22,10 +22,17 @@ Public Class Form1Tests
     Sub OpeningAPictureShowsItInTheAlbumOfItsFolder()
         Dim Chemins As String() = Photos("a.png", "b.jpg", "c.bmp", "notes.txt")
         Using Programme As Process = Lancer("", Chemins(1))
-            Dim Recherche As Process = Process.Start(New ProcessStartInfo("timeout", "30 xdotool search --sync --name ""sur 3  -  Format: JPG  -  Nom: b$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Recherche.WaitForExit()
+            ' Mono names each control's X window after its text; a search fails when a window goes meanwhile
+            Dim Trouve As Boolean = False
+            Dim Limite As Date = Now.AddSeconds(30)
+            Do Until Trouve OrElse Now > Limite
+                Dim Recherche As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""sur 3  -  Format: JPG  -  Nom: b$""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                Recherche.WaitForExit()
+                Trouve = Recherche.ExitCode = 0
+                Threading.Thread.Sleep(200)
+            Loop
             Programme.Kill()
-            Assert.Equal(0, Recherche.ExitCode)
+            Assert.True(Trouve)
         End Using
     End Sub
 

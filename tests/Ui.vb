@@ -42,13 +42,14 @@ Module Ui
         Cible.GetType.GetMethod("On" & Evenement, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Cible, {Args})
     End Sub
 
-    ''' <summary>Does Action while a timer hands the first modal dialog that opens to Repondre</summary>
+    ''' <summary>Does Action while a timer hands each modal dialog that opens to Repondre</summary>
     Sub Modal(ByVal Action As Action, ByVal Repondre As Action(Of Form))
+        Dim Repondus As New List(Of Form)
         Dim Minuteur As New Timer With {.Interval = 50}
         AddHandler Minuteur.Tick, Sub()
                                       For Each F As Form In Application.OpenForms
-                                          If F.Modal Then
-                                              Minuteur.Stop()
+                                          If F.Modal AndAlso Not Repondus.Contains(F) Then
+                                              Repondus.Add(F)
                                               Repondre(F)
                                               Exit For
                                           End If
@@ -59,11 +60,11 @@ Module Ui
         Minuteur.Dispose()
     End Sub
 
-    ''' <summary>Does Action, answers the message box it opens, and returns its text (Nothing if none opened)</summary>
+    ''' <summary>Does Action, answers the message boxes it opens, and returns the first one's text (Nothing if none opened)</summary>
     Function Message(ByVal Action As Action, Optional ByVal Reponse As DialogResult = DialogResult.OK) As String
         Dim Texte As String = Nothing
         Modal(Action, Sub(F)
-                          Texte = CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                          If Texte Is Nothing Then Texte = CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
                           F.DialogResult = Reponse
                       End Sub)
         Return Texte
