@@ -31,6 +31,7 @@ Partial Class Fondu
         Me.ClientSize = New System.Drawing.Size(505, 335)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Fondu"
+        Me.Opacity = 0
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

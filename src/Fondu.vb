@@ -3,8 +3,10 @@ Public Class Fondu
 
     Private Sub Fondu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = Diaporama.CouleurFond 'Noir
-        ' With Vitesse at 0.02 there are about 50 steps of 2 ms, so at least 100 ms that block the
-        ' UI thread.
+        ' Load comes before the form is shown, so it is shown here, still at the designer's
+        ' Opacity 0, for the fade to be seen. With Vitesse at 0.02 there are about 50 steps of 2
+        ' ms, so at least 100 ms that block the UI thread.
+        Me.Show()
         For o As Double = 0 To 1 Step Vitesse
             System.Threading.Thread.Sleep(2)
             Me.Opacity = o

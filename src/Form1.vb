@@ -379,6 +379,8 @@ Public Class Form1
         ' The first command-line element is the program itself, so a second one is the file that
         ' was opened with Photo View.
         If Arguments.Count > 1 Then
+            ' A name given without its folder is taken in the current folder.
+            Arguments(1) = IO.Path.GetFullPath(Arguments(1))
             ' Le chemin d'accès est réccupéré et séparé du nom de fichier
             PathDossier = Arguments(1).Remove((Arguments(1).LastIndexOf(IO.Path.DirectorySeparatorChar)), Arguments(1).Length - Arguments(1).LastIndexOf(IO.Path.DirectorySeparatorChar)) & IO.Path.DirectorySeparatorChar
             ' The album is emptied so it lists only files from this folder.
@@ -395,11 +397,12 @@ Public Class Form1
                     AlbumPhoto.Add(File)
                 End If
             Next
-            ' When no file in the folder has an accepted extension, only the message is shown and
-            ' the window keeps the designer picture.
+            ' When the file given is not among them (it has no accepted extension, or it is
+            ' written differently, for example in letter case), the album is emptied, only the
+            ' message is shown and the window keeps the designer picture.
+            If Not AlbumPhoto.Contains(Arguments(1)) Then AlbumPhoto.Clear()
             If AlbumPhoto.Count > 0 Then
-                ' Index is found by exact comparison with the GetFiles entries. It is -1 when the
-                ' argument is written differently, for example in letter case.
+                ' Index is found by exact comparison with the GetFiles entries.
                 Index = AlbumPhoto.IndexOf(Arguments(1))
                 AfficherImage(Arguments(1))
             Else
@@ -464,7 +467,8 @@ Public Class Form1
     ''' La procedure est utilisée par le BackgroundWorker "Menu"</remarks>
     Private Sub BW_Menu_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW_Menu.DoWork
         ' The loop never exits, so the worker lives until the process ends. BackgroundWorker runs
-        ' on a thread-pool thread, which does not keep the process alive.
+        ' on a thread-pool thread, which does not keep the process alive. The window's controls
+        ' belong to the UI thread, so each change to them is handed to it with Invoke.
         Do
             If MouseInForm() Then
                 ' -1 is the shown position, matching the designer location. The menu slides down
@@ -473,10 +477,10 @@ Public Class Form1
                 If P_Menu.Top < -1 Then
                     For i As Integer = P_Menu.Top To -1
                         If Not MouseInForm() Then Exit For
-                        P_Menu.Top = i
+                        Me.Invoke(Sub(Haut As Integer) P_Menu.Top = Haut, i)
                         System.Threading.Thread.Sleep(10)
                     Next
-                    Me.Refresh()
+                    Me.Invoke(Sub() Me.Refresh())
                 End If
             Else
                 If P_Menu.Top > (0 - P_Menu.Height) Then
@@ -486,7 +490,7 @@ Public Class Form1
                     System.Threading.Thread.Sleep(1000)
                     For i As Integer = P_Menu.Top To 0 - P_Menu.Height Step -1
                         If MouseInForm() Then Exit For
-                        P_Menu.Top = i
+                        Me.Invoke(Sub(Haut As Integer) P_Menu.Top = Haut, i)
                         System.Threading.Thread.Sleep(10)
                     Next
                 End If
@@ -527,11 +531,14 @@ Public Class Form1
         ' image and the file untouched.
         If DroiteGauche.ToLower = "gauche" Then
             Try
-                ' This disposes the displayed copy, which AfficherImage left holding the file.
+                ' This disposes the displayed copy, which AfficherImage left holding the file. The
+                ' form keeps no disposed image, so a failure below leaves nothing invalid to paint.
                 Me.BackgroundImage.Dispose()
+                Me.BackgroundImage = Nothing
 
-                ' Modifie l'amage sur la memoire vive
-                Dim Img As Bitmap = CType(Image.FromFile(Path), Bitmap)
+                ' Modifie l'amage sur la memoire vive. Elle est lue depuis les octets du fichier,
+                ' qui reste ainsi libre pour être supprimé puis réécrit.
+                Dim Img As Bitmap = CType(Image.FromStream(New MemoryStream(File.ReadAllBytes(Path))), Bitmap)
                 ' Rotate270FlipNone turns the picture a quarter turn counter-clockwise, that is,
                 ' to the left.
                 Img.RotateFlip(RotateFlipType.Rotate270FlipNone)
@@ -545,6 +552,7 @@ Public Class Form1
                 Img.Save(Path)
                 While Not System.IO.File.Exists(Path)
                 End While
+                Img.Dispose()
 
                 'Affiche l'image sur Photo View
                 AfficherImage(Path)
@@ -556,9 +564,11 @@ Public Class Form1
         ElseIf DroiteGauche.ToLower = "droite" Then
             Try
                 Me.BackgroundImage.Dispose()
+                Me.BackgroundImage = Nothing
 
-                ' Modifie l'amage sur la memoire vive
-                Dim Img As Bitmap = CType(Image.FromFile(Path), Bitmap)
+                ' Modifie l'amage sur la memoire vive. Elle est lue depuis les octets du fichier,
+                ' qui reste ainsi libre pour être supprimé puis réécrit.
+                Dim Img As Bitmap = CType(Image.FromStream(New MemoryStream(File.ReadAllBytes(Path))), Bitmap)
                 ' Rotate90FlipNone turns the picture a quarter turn clockwise, that is, to the
                 ' right.
                 Img.RotateFlip(RotateFlipType.Rotate90FlipNone)
@@ -572,6 +582,7 @@ Public Class Form1
                 Img.Save(Path)
                 While Not System.IO.File.Exists(Path)
                 End While
+                Img.Dispose()
 
                 'Affiche l'image sur Photo View
                 AfficherImage(Path)
@@ -630,6 +641,7 @@ Public Class Form1
                 Try
                     ' Libère le fichier de l'Affichage de Photo View, pour le reléguer à la Corbeille Photo View
                     Me.BackgroundImage.Dispose()
+                    Me.BackgroundImage = Nothing
                     ' The trash folder on the desktop is created on first use.
                     If Not Directory.Exists(Corbeille) Then Directory.CreateDirectory(Corbeille)
                     ' Test si le nom du fichier existe déja dans la corbeille
@@ -745,26 +757,26 @@ Public Class Form1
             ' the position lies between the centre and the centre plus Vitesse. Each step is
             ' exactly Vitesse pixels, so an approach from either side always lands inside that
             ' band. With XCentre 560 and Vitesse 5, Left 548 goes 553, 558, 563 and stops; Left
-            ' 572 goes 567, 562 and stops.
+            ' 572 goes 567, 562 and stops. The moves are made on the UI thread, through Invoke.
             While Autorise_CenterScreen
                 'Aligne automatiquement la fenêtre dans les bords de l'écran
                 If Me.Left + Me.Width > ScreenWidth Then
-                    Me.Left = ScreenWidth - Me.Width
+                    Me.Invoke(Sub() Me.Left = ScreenWidth - Me.Width)
                 ElseIf Me.Left < 0 Then
-                    Me.Left = 0
+                    Me.Invoke(Sub() Me.Left = 0)
                 End If
                 If Me.Top + Me.Height > ScreenHeight Then
-                    Me.Top = ScreenHeight - Me.Height
+                    Me.Invoke(Sub() Me.Top = ScreenHeight - Me.Height)
                 ElseIf Me.Top < 0 Then
-                    Me.Top = 0
+                    Me.Invoke(Sub() Me.Top = 0)
                 End If
 
                 'Alignement automatique de la fenêtre principale jusqu'à extinsion de la vitesse de centrage ou atteinte dû centre de l'écran
                 If Me.Left < XCentre Or Me.Left > XCentre + Vitesse Then
-                    Me.Left = Me.Left + PasX
+                    Me.Invoke(Sub() Me.Left = Me.Left + PasX)
                 End If
                 If Me.Top < YCentre Or Me.Top > YCentre + Vitesse Then
-                    Me.Top = Me.Top + PasY
+                    Me.Invoke(Sub() Me.Top = Me.Top + PasY)
                 End If
 
                 ' The 5 ms pause sets the glide speed together with Vitesse: 5 px per at least 5
@@ -1112,6 +1124,7 @@ Public Class Form1
                 Try
                     ' Libère le fichier de l'Affichage de Photo View, pour le reléguer à la Corbeille Photo View
                     Me.BackgroundImage.Dispose()
+                    Me.BackgroundImage = Nothing
                     If Not Directory.Exists(Corbeille) Then Directory.CreateDirectory(Corbeille)
                     ' Test si le nom du fichier existe déja dans la corbeille
                     If File.Exists(Corbeille & IO.Path.DirectorySeparatorChar & AlbumPhoto.Item(Index).ToString.Remove(0, AlbumPhoto.Item(Index).ToString.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)) Then

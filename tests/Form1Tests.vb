@@ -21,35 +21,42 @@ Public Class Form1Tests
     <Fact>
     Sub OpeningAPictureShowsItInTheAlbumOfItsFolder()
         Dim Chemins As String() = Photos("a.png", "b.jpg", "c.bmp", "notes.txt")
-        Using Programme As Process = Lancer("", Chemins(1))
-            ' Mono names each control's X window after its text; a search fails when a window goes meanwhile
-            Dim Trouve As Boolean = False
-            Dim Limite As Date = Now.AddSeconds(30)
-            Do Until Trouve OrElse Now > Limite
-                Dim Recherche As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""sur 3  -  Format: JPG  -  Nom: b$""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-                Recherche.WaitForExit()
-                Trouve = Recherche.ExitCode = 0
-                Threading.Thread.Sleep(200)
-            Loop
-            Programme.Kill()
-            Assert.True(Trouve)
-        End Using
+        ' Given with its folder, then by its name alone from its folder
+        For Each Lancement As String() In {New String() {Chemins(1), ""}, New String() {"b.jpg", IO.Path.GetDirectoryName(Chemins(1))}}
+            Using Programme As Process = Lancer("", Lancement(0), Lancement(1))
+                ' Mono names each control's X window after its text; a search fails when a window goes meanwhile
+                Dim Trouve As Boolean = False
+                Dim Limite As Date = Now.AddSeconds(30)
+                Do Until Trouve OrElse Now > Limite
+                    Dim Recherche As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name ""sur 3  -  Format: JPG  -  Nom: b$""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                    Recherche.WaitForExit()
+                    Trouve = Recherche.ExitCode = 0
+                    Threading.Thread.Sleep(200)
+                Loop
+                Programme.Kill()
+                Programme.WaitForExit()
+                Assert.True(Trouve, Lancement(0))
+            End Using
+        Next
     End Sub
 
     <Fact>
     Sub AFolderWithoutPictureGivesTheMessageNamingTheFile()
-        Using Programme As Process = Lancer("--trace=M:System.Windows.Forms.MessageBox:Show", Photos("notes.txt")(0))
-            Dim Lecture = Task.Run(Function()
-                                       Dim Ligne As String
-                                       Do
-                                           Ligne = Programme.StandardOutput.ReadLine()
-                                       Loop Until Ligne Is Nothing OrElse Ligne.Contains("ENTER: System.Windows.Forms.MessageBox:Show")
-                                       Return Ligne
-                                   End Function)
-            Lecture.Wait(30000)
-            Programme.Kill()
-            Assert.Contains("Photo View n'a pas réussi à ouvrir le fichier ""notes.txt""", Lecture.Result)
-        End Using
+        ' Alone in its folder, then beside a picture, a file that is none is not opened
+        For Each Chemin As String In {Photos("notes.txt")(0), Photos("a.png", "notes.txt")(1)}
+            Using Programme As Process = Lancer("--trace=M:System.Windows.Forms.MessageBox:Show", Chemin)
+                Dim Lecture = Task.Run(Function()
+                                           Dim Ligne As String
+                                           Do
+                                               Ligne = Programme.StandardOutput.ReadLine()
+                                           Loop Until Ligne Is Nothing OrElse Ligne.Contains("ENTER: System.Windows.Forms.MessageBox:Show")
+                                           Return Ligne
+                                       End Function)
+                Lecture.Wait(30000)
+                Programme.Kill()
+                Assert.Contains("Photo View n'a pas réussi à ouvrir le fichier ""notes.txt""", Lecture.Result)
+            End Using
+        Next
     End Sub
 
     <Fact>
@@ -87,6 +94,13 @@ Public Class Form1Tests
                 Using Img As New Bitmap(Chemin)
                     Assert.Equal(New Size(40, 30), Img.Size)
                     Assert.Equal(Color.Red.ToArgb, Img.GetPixel(0, 0).ToArgb)
+                End Using
+
+                ' A rotation that fails (the file went meanwhile) says so and leaves the window paintable
+                IO.File.Delete(Chemin)
+                Assert.StartsWith("Erreur: ", Message(Sub() Raise(F, "KeyDown", New KeyEventArgs(Keys.F10))))
+                Using Img As New Bitmap(F.Width, F.Height)
+                    F.DrawToBitmap(Img, New Rectangle(Point.Empty, F.Size))
                 End Using
             End Sub)
     End Sub
@@ -160,6 +174,27 @@ Public Class Form1Tests
                 Assert.StartsWith("Affiche le diaporama", F.L_NomImage.Text)
                 Raise(F.P_Diapo, "MouseLeave", EventArgs.Empty)
                 Assert.Equal("Aucune image", F.L_NomImage.Text)
+
+                ' Moved away, the window glides back to the centre, each move made on its own thread:
+                ' Windows Forms is told to refuse a change from any other. Shown in the test host,
+                ' Form1 takes the host's own arguments for a picture, and its message is answered.
+                Message(Sub() F.Show())
+                Control.CheckForIllegalCrossThreadCalls = True
+                Try
+                    F.Location = Point.Empty
+                    Raise(F, "ResizeEnd", EventArgs.Empty)
+                    Dim Ecran As Rectangle = Screen.PrimaryScreen.WorkingArea
+                    Dim Centre As New Point((Ecran.Width - F.Width) \ 2, (Ecran.Height - F.Height) \ 2)
+                    Dim Limite As Date = Now.AddSeconds(10)
+                    Do Until (Math.Abs(F.Left - Centre.X) <= 5 AndAlso Math.Abs(F.Top - Centre.Y) <= 5) OrElse Now > Limite
+                        Application.DoEvents()
+                    Loop
+                    Assert.InRange(F.Left, Centre.X - 5, Centre.X + 5)
+                    Assert.InRange(F.Top, Centre.Y - 5, Centre.Y + 5)
+                Finally
+                    Control.CheckForIllegalCrossThreadCalls = False
+                    F.Close()
+                End Try
             End Sub)
     End Sub
 End Class

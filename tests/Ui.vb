@@ -93,9 +93,9 @@ Module Ui
         Return F
     End Function
 
-    ''' <summary>Starts the built program under this display with mono's own options and a picture's path</summary>
-    Function Lancer(ByVal Options As String, ByVal Chemin As String) As Process
+    ''' <summary>Starts the built program under this display with mono's own options and a picture's path, from the folder given (else this one)</summary>
+    Function Lancer(ByVal Options As String, ByVal Chemin As String, Optional ByVal Dossier As String = "") As Process
         Dim Programme As String = GetType(Photo_View.Form1).Assembly.Location
-        Return Process.Start(New ProcessStartInfo("mono", Options & " """ & Programme & """ """ & Chemin & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return Process.Start(New ProcessStartInfo("mono", Options & " """ & Programme & """ """ & Chemin & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Dossier})
     End Function
 End Module
