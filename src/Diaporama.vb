@@ -32,7 +32,7 @@ Public Class Diaporama
     ''' Alternates two images each Timer_Logo tick (1000 ms). The pair depends on whether the show
     ''' is running.
     ''' </summary>
-    Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Logo.Tick
+    Private Sub Timer_Logo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Logo.Tick
         If Fait = True Then
             If Not DiaporamaEnCours Then
                 P_Play.BackgroundImage = My.Resources._120

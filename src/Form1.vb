@@ -844,7 +844,7 @@ Public Class Form1
     ''' 
     ''' La procedure est utilisée par la GroupBox de selection du fond d'écran
     ''' </remarks>
-    Private Sub Panel1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles P_FondEcran.Click
+    Private Sub P_FondEcran_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles P_FondEcran.Click
         ' Confirmation is asked only when an image is shown. The path passed on is the current
         ' AlbumPhoto entry.
         If AlbumPhoto.Count > 0 Then
