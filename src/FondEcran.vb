@@ -12,9 +12,7 @@ Public Class FondEcran
 
     Public Shared Sub Changer(ByVal Path As String)
         Try
-            ' 2 Or 1 equals SPIF_SENDWININICHANGE Or SPIF_UPDATEINIFILE, so the new wallpaper is
-            ' saved and other windows are told of it.
-            SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, Path, 2 Or 1)
+            SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, Path, SPIF_SENDWININICHANGE Or SPIF_UPDATEINIFILE)
         Catch ex As Exception
             MsgBox("Erreur lors du changement du fond d'écran: " & ex.Message)
         End Try
