@@ -147,17 +147,16 @@ Public Class Diaporama
             ' The fade form appears only in full screen with "Fondu". It is shown before the image
             ' changes and closed after Refresh, so the new photo is painted beneath it.
             If CB_TypeDiaporama.SelectedIndex = 0 And CB_TypeTransition.SelectedIndex = 0 Then Fondu.Show()
-            Form1.AfficherImage(CStr(Form1.AlbumPhoto.Item(IndexDiapo)))
+            Form1.AfficherImage(Form1.AlbumPhoto.Item(IndexDiapo))
             Form1.Refresh()
             If CB_TypeDiaporama.SelectedIndex = 0 And CB_TypeTransition.SelectedIndex = 0 Then Fondu.Close()
         Else
             ' Only looping or random play with at least one photo restarts. An empty album in
             ' these modes leaves each tick doing nothing.
-            Dim Loop_ As Boolean = (Form1.AlbumPhoto.Count > 0) And ((CB_TypeLecture.SelectedIndex = 1) Or CB_TypeLecture.SelectedIndex = 2)
-            If Loop_ Then
+            If (Form1.AlbumPhoto.Count > 0) And ((CB_TypeLecture.SelectedIndex = 1) Or CB_TypeLecture.SelectedIndex = 2) Then
                 IndexDiapo = 0
                 If CB_TypeDiaporama.SelectedIndex = 0 And CB_TypeTransition.SelectedIndex = 0 Then Fondu.Show()
-                Form1.AfficherImage(CStr(Form1.AlbumPhoto.Item(IndexDiapo)))
+                Form1.AfficherImage(Form1.AlbumPhoto.Item(IndexDiapo))
                 Form1.Refresh()
                 If CB_TypeDiaporama.SelectedIndex = 0 And CB_TypeTransition.SelectedIndex = 0 Then Fondu.Close()
             Else
