@@ -156,7 +156,7 @@ Public Class Form1
         Y = Me.Top - YCentre
 
         If X > 0 Then
-            PasX = 0 - Vitesse
+            PasX = -Vitesse
         ElseIf X < 0 Then
             PasX = Vitesse
         ElseIf X = 0 Then
@@ -167,7 +167,7 @@ Public Class Form1
         End If
 
         If Y > 0 Then
-            PasY = 0 - Vitesse
+            PasY = -Vitesse
         ElseIf Y < 0 Then
             PasY = Vitesse
         ElseIf Y = 0 Then
@@ -483,12 +483,12 @@ Public Class Form1
                     Me.Invoke(Sub() Me.Refresh())
                 End If
             Else
-                If P_Menu.Top > (0 - P_Menu.Height) Then
+                If P_Menu.Top > -P_Menu.Height Then
                     ' The one-second wait keeps the menu open briefly after the pointer leaves. It
                     ' then slides up to -Height, one pixel every 10 ms, and stops as soon as the
                     ' pointer comes back.
                     System.Threading.Thread.Sleep(1000)
-                    For i As Integer = P_Menu.Top To 0 - P_Menu.Height Step -1
+                    For i As Integer = P_Menu.Top To -P_Menu.Height Step -1
                         If MouseInForm() Then Exit For
                         Me.Invoke(Sub(Haut As Integer) P_Menu.Top = Haut, i)
                         System.Threading.Thread.Sleep(10)
